@@ -44,7 +44,7 @@ Public Class JobTests
                                     shown = CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
                                     box.Close()
                                 End Sub)
-                Plan("Show a message", 0, 0, 1)
+                Plan("Show a message", 0, 0, 2)
                 PumpUntil(Function() shown IsNot Nothing)
                 Assert.Equal("Time to go", shown)
                 Assert.Equal("Currently", Forms.arret_cours.lbl_status.Text)
@@ -66,7 +66,7 @@ Public Class JobTests
         Try
             Run(Sub()
                     Start()
-                    Plan(action, 0, 0, 1)
+                    Plan(action, 0, 0, 2)
                     PumpUntil(Function() Not Forms.arret_cours.Timer1.Enabled)
                     Assert.Equal(resets, Forms.arret_cours.lbl_status.Text = "Currently" AndAlso Forms.arret.Visible)
                 End Sub)
