@@ -19,6 +19,8 @@ Partial Public Class arret_cours
 
     Private Sub arret_cours_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Shutdown_Delayer_Aero.arret.Visible = True
+        ' Closing by hand only hides the window, so the same window shows the next countdown.
+        If e.CloseReason = CloseReason.UserClosing Then e.Cancel = True
     End Sub
 
     Private Sub arret_cours_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -82,9 +84,8 @@ Partial Public Class arret_cours
                 ' Above 60 seconds the text shows minutes; from 60 down it shows seconds.
                 If temps_restant > 60 Then
                     lbl_status.Text = "Time remaining:"
-                    ' Minutes are rounded up by adding one to the whole minutes: 125 s gives
-                    ' Int(2.08)+1 = 3, and exactly 120 s also gives 3.
-                    lbl_temps.Text = Str(Int(temps_restant / 60) + 1) & " minutes"
+                    ' Minutes are rounded up: 125 s gives 3, exactly 120 s gives 2.
+                    lbl_temps.Text = Str(Math.Ceiling(temps_restant / 60)) & " minutes"
                 Else
                     lbl_status.Text = "Time remaining:"
                     lbl_temps.Text = Str(temps_restant) & " second(s)"
@@ -101,7 +102,7 @@ Partial Public Class arret_cours
                     lbl_status.Text = "Session closing"
                     ' Str puts a leading space before a positive number, which keeps it apart from
                     ' "in": 5 gives "in 5 second(s)".
-                    lbl_temps.Text = "in" & Str(Int(temps_restant / 60) + 1) & " minutes"
+                    lbl_temps.Text = "in" & Str(Math.Ceiling(temps_restant / 60)) & " minutes"
                 Else
                     lbl_status.Text = "Session closing"
                     lbl_temps.Text = "in" & Str(temps_restant) & " second(s)"
@@ -116,7 +117,7 @@ Partial Public Class arret_cours
             Else
                 If temps_restant > 60 Then
                     lbl_status.Text = "Computer shutdown"
-                    lbl_temps.Text = "in" & Str(Int(temps_restant / 60) + 1) & " minutes"
+                    lbl_temps.Text = "in" & Str(Math.Ceiling(temps_restant / 60)) & " minutes"
                 Else
                     lbl_status.Text = "Computer shutdown"
                     lbl_temps.Text = "in" & Str(temps_restant) & " second(s)"
@@ -131,7 +132,7 @@ Partial Public Class arret_cours
             Else
                 If temps_restant > 60 Then
                     lbl_status.Text = "Computer restart"
-                    lbl_temps.Text = "in" & Str(Int(temps_restant / 60) + 1) & " minutes"
+                    lbl_temps.Text = "in" & Str(Math.Ceiling(temps_restant / 60)) & " minutes"
                 Else
                     lbl_status.Text = "Computer restart"
                     lbl_temps.Text = "in" & Str(temps_restant) & " second(s)"
@@ -155,7 +156,7 @@ Partial Public Class arret_cours
             Else
                 If temps_restant > 60 Then
                     lbl_status.Text = "Computer sleep"
-                    lbl_temps.Text = "in" & Str(Int(temps_restant / 60) + 1) & " minutes"
+                    lbl_temps.Text = "in" & Str(Math.Ceiling(temps_restant / 60)) & " minutes"
                 Else
                     lbl_status.Text = "Computer sleep"
                     lbl_temps.Text = "in" & Str(temps_restant) & " second(s)"
@@ -176,7 +177,7 @@ Partial Public Class arret_cours
             Else
                 If temps_restant > 60 Then
                     lbl_status.Text = "Computer hibernation"
-                    lbl_temps.Text = "in" & Str(Int(temps_restant / 60) + 1) & " minutes"
+                    lbl_temps.Text = "in" & Str(Math.Ceiling(temps_restant / 60)) & " minutes"
                 Else
                     lbl_status.Text = "Computer hibernation"
                     lbl_temps.Text = "in" & Str(temps_restant) & " second(s)"

@@ -90,6 +90,8 @@ Public Class JobTests
                 Assert.True(Forms.arret.Visible)
                 Plan("Restart", 0, 0, 5)
                 PumpUntil(Function() Forms.arret_cours.lbl_temps.Text = "in 4 second(s)")
+                Assert.Same(cours, Forms.arret_cours)
+                Assert.True(cours.Visible)
             End Sub)
     End Sub
 
@@ -101,7 +103,7 @@ Public Class JobTests
                 Dim designer = cours.lbl_status.ForeColor
                 Plan("Sleep", 0, 5, 1)
                 PumpUntil(Function() cours.temps_restant = 300)
-                Assert.Equal("in 6 minutes", cours.lbl_temps.Text)
+                Assert.Equal("in 5 minutes", cours.lbl_temps.Text)
                 Assert.Equal(designer, cours.lbl_temps.ForeColor)
                 PumpUntil(Function() cours.temps_restant = 299)
                 Assert.Equal(Color.Red, cours.lbl_status.ForeColor)
