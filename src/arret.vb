@@ -5,7 +5,6 @@ Public Class arret
 
 
     Private Sub frm_arret_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim arret_fait As Integer = -1
         txt_action.Text = "Shutdown"
         bulle_site.SetToolTip(logo, "Follow me on DeviantART:" & vbCr & "http://artist.example/")
         arret_cours.Show(Nothing)

@@ -1,5 +1,4 @@
 Imports System.Windows.Forms
-Imports System.Runtime.InteropServices
 Imports FixSoft.Fixed.Forms
 
 
